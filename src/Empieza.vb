@@ -44,7 +44,7 @@ Class Empieza
             MsgBox(ex.Message)
         End Try
     End Sub
-    Private Shared Sub AddProperty(ByVal propertyName As String, ByVal defaultValue As String, _
+    Friend Shared Sub AddProperty(ByVal propertyName As String, ByVal defaultValue As String, _
 ByVal propertyType As Type)
         Dim ProviderName As String = "LocalFileSettingsProvider"
         Dim attributeCollection = New System.Configuration.SettingsAttributeDictionary()

@@ -10,7 +10,7 @@ Public Class Indices
         InitializeComponent()
         ' Image.FromFile throws if the picture is missing, so the form cannot open without it, and
         ' the file stays locked while the image is in use.
-        BackgroundImage = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath & "\recursos\FondoCIECtr.jpg")
+        BackgroundImage = System.Drawing.Image.FromFile(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "recursos", "FondoCIECtr.jpg"))
 
     End Sub
 

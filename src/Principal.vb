@@ -20,10 +20,10 @@ Public Class Principal
 
         ' Image.FromFile throws if the picture is missing and keeps the file locked while the
         ' image is in use.
-        Me.BackgroundImage = Image.FromFile(Application.StartupPath & "\recursos\FondoGALTEDOR.jpg")
+        Me.BackgroundImage = Image.FromFile(Path.Combine(Application.StartupPath, "recursos", "FondoGALTEDOR.jpg"))
 
         Dim di As DriveInfo
-        di = New System.IO.DriveInfo(Environment.SystemDirectory)
+        di = New System.IO.DriveInfo(If(Environment.SystemDirectory = "", "/", Environment.SystemDirectory))
 
         _Año = Año
         _RutaOrigenBC3 = Application.StartupPath & "\recursos\"
