@@ -52,6 +52,7 @@ Namespace ComponentSoft.Compression
 
         Public Sub Open(ByVal path As String)
             _archivo = New ZipFile(path)
+            _cancelado = False
         End Sub
 
         Public Sub Close()
@@ -68,7 +69,6 @@ Namespace ComponentSoft.Compression
         ''' the bytes written after each block.
         ''' </summary>
         Public Sub ExtractAll(ByVal folder As String, ByVal options As ComponentSoft.IO.TransferOptions)
-            _cancelado = False
             _archivo.Password = Password
             Dim entradas As New List(Of ZipEntry)
             Dim total As Long = 0
