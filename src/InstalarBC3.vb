@@ -44,12 +44,13 @@ Public Class InstalarBC3
                , ComponentSoft.IO.SymlinksResolveAction.Follow, True)
             Zip1.Password = "<ZIP_PASSWORD>"
             Zip1.ExtractAll(_RutaDestino, Options)
-            Zip1.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
             ' Caught errors leave e.Error empty. Setting Cancel here is what stops completion from
             ' reporting OK.
             Button1_Click(Nothing, Nothing)
+        Finally
+            Zip1.Close()
         End Try
     End Sub
 

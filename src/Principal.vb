@@ -103,22 +103,27 @@ Public Class Principal
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         If MsgBox("Desinstalación, ¿Desea continuar?", MsgBoxStyle.YesNo, "Atención") = MsgBoxResult.Yes Then
             Me.Cursor = Cursors.WaitCursor
+            Try
 
-            'Fase 1 de desinstalación: Borrar los archivos
+                'Fase 1 de desinstalación: Borrar los archivos
 
-            If Directory.Exists(_RutaDestinoBC3) Then
-                ' Recursive delete removes the whole datos folder, including files of other years,
-                ' so the next BC3 click reinstalls.
-                Directory.Delete(_RutaDestinoBC3, True)
-            End If
+                If Directory.Exists(_RutaDestinoBC3) Then
+                    ' Recursive delete removes the whole datos folder, including files of other years,
+                    ' so the next BC3 click reinstalls.
+                    Directory.Delete(_RutaDestinoBC3, True)
+                End If
 
-            Dim desktopPath As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
-            If File.Exists(desktopPath & "\Galtedor HTML.lnk") Then
-                File.Delete(desktopPath & "\Galtedor HTML.lnk")
-            End If
+                Dim desktopPath As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
+                If File.Exists(desktopPath & "\Galtedor HTML.lnk") Then
+                    File.Delete(desktopPath & "\Galtedor HTML.lnk")
+                End If
 
-            Me.Cursor = Cursors.Default
-            MsgBox("Operación terminada", MsgBoxStyle.OkOnly, "Desinstalación")
+                Me.Cursor = Cursors.Default
+                MsgBox("Operación terminada", MsgBoxStyle.OkOnly, "Desinstalación")
+            Catch ex As Exception
+                Me.Cursor = Cursors.Default
+                MsgBox(ex.Message)
+            End Try
         End If
     End Sub
 

@@ -56,7 +56,7 @@ Namespace ComponentSoft.Compression
         End Sub
 
         Public Sub Close()
-            _archivo.Close()
+            If _archivo IsNot Nothing Then _archivo.Close()
             _archivo = Nothing
         End Sub
 

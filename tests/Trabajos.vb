@@ -97,11 +97,26 @@ Public Class Trabajos
     <Fact>
     Public Sub DesinstalarBorraDatos()
         Directory.CreateDirectory(_datos)
-        File.WriteAllText(Path.Combine(_datos, "GaltedorBC3-R_2024.bc3"), "~V|")
-        Using p As New Principal("2024"), r As New Respondedor()
+        Dim archivo As String = Path.Combine(_datos, "GaltedorBC3-R_2024.bc3")
+        File.WriteAllText(archivo, "~V|")
+        Using p As New Principal("2024")
             p.Show()
-            p.Button1.PerformClick()
-            Assert.Equal("Operación terminada", r.Mensajes.Last())
+            ' A file that can't be deleted (immutable, as the tests run as root): the error is
+            ' shown, not success, and the program goes on.
+            Process.Start("chattr", "+i """ & archivo & """").WaitForExit()
+            Try
+                Using r As New Respondedor()
+                    p.Button1.PerformClick()
+                    Assert.NotEqual("Operación terminada", r.Mensajes.Last())
+                    Assert.Equal(Cursors.Default, p.Cursor)
+                End Using
+            Finally
+                Process.Start("chattr", "-i """ & archivo & """").WaitForExit()
+            End Try
+            Using r As New Respondedor()
+                p.Button1.PerformClick()
+                Assert.Equal("Operación terminada", r.Mensajes.Last())
+            End Using
         End Using
         Assert.False(Directory.Exists(_datos))
     End Sub
