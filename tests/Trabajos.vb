@@ -154,8 +154,7 @@ Public Class Trabajos
         Inherits MarshalByRefObject
 
         Public Sub Guardar(ByVal nombre As String, ByVal valor As String)
-            Call New DynamicSettings().AddSetMySetting(nombre, valor, True, False)
-            Global.RehabilitacionBC3.My.MySettings.Default.Save()
+            Call New DynamicSettings().AddSetMySetting(nombre, valor, True, True)
         End Sub
 
         Public Function Leer(ByVal nombre As String) As String
