@@ -17,24 +17,24 @@ Class Empieza
             Zip.ExtractAll(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData), Options)
             Zip.Close()
 
-            Dim NamaLengkap As String
+            Dim Año As String
             Dim objreader As New StreamReader(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\galtedorCFG.txt")
-            ' Only the first line is used as the user name. An empty file yields Nothing, which &
+            ' Only the first line is used: the edition year. An empty file yields Nothing, which &
             ' treats as an empty string.
-            NamaLengkap = objreader.ReadLine()
+            Año = objreader.ReadLine()
             objreader.Close()
             ' The file is removed once read so the extracted text does not stay on disk.
             File.Delete(System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\galtedorCFG.txt")
             'esta clave es para guardar la clave de licencia.
             Dim Clave As String = ""
-            ' The setting name carries the user name, so each name has its own stored key.
-            Ds.AddGetMySetting("ClaveB" & NamaLengkap, Clave, True, False)
+            ' The setting name carries the year, so each year has its own stored key.
+            Ds.AddGetMySetting("ClaveB" & Año, Clave, True, False)
             If Clave = "" Then
-                Dim Reg As New Registro(NamaLengkap)
+                Dim Reg As New Registro(Año)
                 Reg.Show()
                 Application.Run(Reg)
             Else
-                Dim Form1 As New Principal(NamaLengkap)
+                Dim Form1 As New Principal(Año)
                 Form1.Show()
                 Application.Run(Form1)
             End If
