@@ -21,7 +21,7 @@ Public Class InstalarBC3
         _RutaDestino = RutaDestino
     End Sub
 
-    Private Sub InstalarHTML_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub InstalarBC3_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         BackgroundWorker1.RunWorkerAsync()
 
     End Sub
