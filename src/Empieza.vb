@@ -51,9 +51,9 @@ ByVal propertyType As Type)
         Dim userScopedAttribute = New System.Configuration.UserScopedSettingAttribute()
         attributeCollection.Add(userScopedAttribute.TypeId, userScopedAttribute)
 
-        Dim sProperty = New System.Configuration.SettingsProperty(New System.Configuration.SettingsProperty(propertyName, _
+        Dim sProperty = New System.Configuration.SettingsProperty(propertyName, _
                             propertyType, My.MySettings.Default.Providers(ProviderName), _
-                            False, defaultValue, System.Configuration.SettingsSerializeAs.String, attributeCollection, False, False))
+                            False, defaultValue, System.Configuration.SettingsSerializeAs.String, attributeCollection, False, False)
         My.MySettings.Default.Properties.Add(sProperty)
     End Sub
 End Class
